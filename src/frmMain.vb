@@ -87,11 +87,12 @@ Public Class frmMain
         prgCompress.Value = 0
 
         Dim roopMax As Integer
-        ' Start no more jobs than there are rows.
-        If dsFileInfo.dtFileInfo.Rows.Count >= mtnum Then
+        ' Start no more jobs than there are rows left to encode; finished and stopped rows would
+        ' never raise appcnt, and the loop below would not end.
+        If dsFileInfo.dtFileInfo.Select("pathState < 3").Length >= mtnum Then
             roopMax = mtnum
         Else
-            roopMax = dsFileInfo.dtFileInfo.Rows.Count
+            roopMax = dsFileInfo.dtFileInfo.Select("pathState < 3").Length
         End If
         ' Every job started increments appcnt, which is what ends this loop.
         Do While appcnt < roopMax
@@ -157,7 +158,7 @@ Public Class frmMain
             ptpsub = New System.Diagnostics.Process()
 
             'コマンド文字列設定
-            ptpsub.StartInfo.FileName = "ffmpeg\ffmpeg.exe"
+            ptpsub.StartInfo.FileName = System.IO.Path.Combine("ffmpeg", "ffmpeg.exe")
             ptpsub.StartInfo.Arguments = sParam
             ptpsub.StartInfo.CreateNoWindow = True
             ptpsub.StartInfo.UseShellExecute = False
@@ -236,6 +237,7 @@ MessageBoxIcon.Warning)
         RowInfoClear.progress = 100
         RowInfoClear.pathState = RowInfoClear.pathState + 1
         RowInfoClear.rowLock = False
+        counter += 1
         prgCompress.Value = CType(counter / dsFileInfo.dtFileInfo.Rows.Count * 50, Integer)
 
         If exitedPathState = 1 Then
@@ -267,11 +269,11 @@ MessageBoxIcon.Warning)
             Dim fileName = RowInfoClear.fileName
             param = "-y -i """ & RowInfoClear.filePath & """ " & _
                 "-f image2 -ss 5 -vframes 1 -s 160x120 -an "
-            param = param & """" & outputfolder & fileName & ".jpg"""
+            param = param & """" & outputfolder & "\" & fileName & ".jpg"""
 
             Dim ptjpg As New System.Diagnostics.Process()
             'コマンド文字列設定
-            ptjpg.StartInfo.FileName = "ffmpeg\ffmpeg.exe"
+            ptjpg.StartInfo.FileName = System.IO.Path.Combine("ffmpeg", "ffmpeg.exe")
             ptjpg.StartInfo.Arguments = param
             ptjpg.StartInfo.CreateNoWindow = True
             ptjpg.StartInfo.UseShellExecute = False
@@ -332,7 +334,7 @@ MessageBoxIcon.Warning)
     Private Sub setDataRow(ByVal fullPath As String)
 
         Dim ds As fileInfo.dtFileInfoRow = dsFileInfo.dtFileInfo.NewdtFileInfoRow()
-        Dim Files() As String = fullPath.Split("\"c)
+        Dim Files() As String = fullPath.Split(System.IO.Path.DirectorySeparatorChar)
 
         ds.filePath = fullPath
         ds.fileName = Files(Files.Length - 1)
@@ -341,12 +343,12 @@ MessageBoxIcon.Warning)
         If System.IO.Directory.Exists(fullPath) = True Then
             'フォルダならば認識
             'DVDファイル群かどうか確認 DVDならば VTS_01_1.VOB が存在する
-            If System.IO.File.Exists(fullPath & "\VTS_01_1.VOB") = True Then
-                ds.filePath = fullPath & "\VTS_01_1.VOB"
+            If System.IO.File.Exists(System.IO.Path.Combine(fullPath, "VTS_01_1.VOB")) = True Then
+                ds.filePath = System.IO.Path.Combine(fullPath, "VTS_01_1.VOB")
                 ds.fileVob = True
                 ds.pathDrive = System.IO.Directory.GetDirectoryRoot(System.IO.Directory.GetCurrentDirectory)
-            ElseIf System.IO.File.Exists(fullPath & "\VIDEO_TS\VTS_01_1.VOB") = True Then
-                ds.filePath = fullPath & "\VIDEO_TS\VTS_01_1.VOB"
+            ElseIf System.IO.File.Exists(System.IO.Path.Combine(fullPath, "VIDEO_TS", "VTS_01_1.VOB")) = True Then
+                ds.filePath = System.IO.Path.Combine(fullPath, "VIDEO_TS", "VTS_01_1.VOB")
                 ds.fileVob = True
                 ds.pathDrive = System.IO.Directory.GetDirectoryRoot(System.IO.Directory.GetCurrentDirectory)
             Else
