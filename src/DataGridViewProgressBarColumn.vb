@@ -18,7 +18,7 @@ Public Class DataGridViewProgressBarCell
     Protected Overrides Sub Paint(ByVal graphics As Graphics, ByVal clipBounds As Rectangle, ByVal cellBounds As Rectangle, ByVal rowIndex As Integer, ByVal cellState As DataGridViewElementStates, ByVal value As Object, ByVal formattedValue As Object, ByVal errorText As String, ByVal cellStyle As DataGridViewCellStyle, ByVal advancedBorderStyle As DataGridViewAdvancedBorderStyle, ByVal paintParts As DataGridViewPaintParts)
         MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, cellState, value, String.Empty, errorText, cellStyle, advancedBorderStyle, paintParts)
         Dim column As DataGridViewProgressBarColumn = CType(Me.OwningColumn, DataGridViewProgressBarColumn)
-        If IsNumeric(value) = False OrElse column.Maximum <= column.Mimimum Then Exit Sub
+        If IsNumeric(value) = False Then Exit Sub
 
         ' The bar's share of the cell is the value's place between Mimimum and Maximum.
         Dim rate As Double = (CDbl(value) - column.Mimimum) / (column.Maximum - column.Mimimum)
