@@ -195,7 +195,7 @@ MessageBoxIcon.Warning)
             Dim currentTime As Double
             If e.Data.Contains("time=") = True Then
                 Dim regex As New System.Text.RegularExpressions.Regex( _
-                    "time=([0-9]{1,2}:)*[0-9]{1,2}\.[0-9]", _
+                    "time=([0-9]{1,2}:)*[0-9]+\.[0-9]", _
                     System.Text.RegularExpressions.RegexOptions.IgnoreCase Or _
                     System.Text.RegularExpressions.RegexOptions.Singleline)
                 Dim match As System.Text.RegularExpressions.Match = regex.Match(e.Data)
@@ -363,7 +363,7 @@ MessageBoxIcon.Warning)
         End If
 
         '2重登録はしない
-        If dsFileInfo.dtFileInfo.Select("filePath = '" & fullPath.Replace("'", "''") & "'").Length > 0 Then
+        If dsFileInfo.dtFileInfo.Select("filePath = '" & ds.filePath.Replace("'", "''") & "'").Length > 0 Then
             Exit Sub
         End If
         Try

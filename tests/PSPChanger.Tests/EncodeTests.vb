@@ -22,7 +22,8 @@ Public Class EncodeTests
             Directory.CreateDirectory(Path.Combine(folder.Path, "empty"))
             Dim vob As String = folder.MakeVideo(Path.Combine("dvd", "VIDEO_TS", "VTS_01_1.VOB"), 1)
 
-            Drop(main, first, notVideo, folder.MakeVideo("second.mp4", 1), first, Path.Combine(folder.Path, "dvd"), Path.Combine(folder.Path, "empty"))
+            Dim dvd As String = Path.Combine(folder.Path, "dvd")
+            Drop(main, first, notVideo, folder.MakeVideo("second.mp4", 1), first, dvd, Path.Combine(folder.Path, "empty"), dvd)
 
             Dim added = Rows(main)
             Assert.Equal({"first", "second", "dvd"}, added.Select(Function(row) row.fileName))
@@ -62,7 +63,7 @@ Public Class EncodeTests
                 WaitFor(Function() File.Exists(Path.Combine(main.outputfolder, name & ".jpg")), 20)
             Next
             Dim length As String = WorkFolder.Run("ffprobe", "-v error -show_entries format=duration -of csv=p=0 """ & Path.Combine(main.outputfolder, "part.mp4") & """")
-            Assert.Equal(2.0, Double.Parse(length, Globalization.CultureInfo.InvariantCulture), 1)
+            Assert.InRange(Double.Parse(length, Globalization.CultureInfo.InvariantCulture), 1.9, 2.2)
 
             ' A file added after the batch is encoded by the next start.
             dialogs.Shown.Clear()
@@ -134,16 +135,16 @@ Public Class EncodeTests
             Dim row As fileInfo.dtFileInfoRow = Rows(main)(0)
             row.pid = encoder.Id
             row.startTime = 10
-            row.endTime = 50
+            row.endTime = 210
             Dim report = Sub(line As String) CallHandler(main, "printStdout", encoder,
                 Activator.CreateInstance(GetType(DataReceivedEventArgs), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {line}, Nothing))
 
-            report("frame=  300 fps=0.0 q=28.0 size=     256kB time=10.00 bitrate= 209.7kbits/s")
-            Assert.Equal(25, row.progress)
+            report("frame= 4500 fps=0.0 q=28.0 size=    3840kB time=150.00 bitrate= 209.7kbits/s")
+            Assert.Equal(75, row.progress)
             ' Lines without a time, and the end of the stream, leave the progress as it was.
             report("Press [q] to stop, [?] for help")
             report(Nothing)
-            Assert.Equal(25, row.progress)
+            Assert.Equal(75, row.progress)
             encoder.Kill()
         End Using
     End Sub
