@@ -89,10 +89,11 @@ Public Class frmMain
         Dim roopMax As Integer
         ' Start no more jobs than there are rows left to encode; finished and stopped rows would
         ' never raise appcnt, and the loop below would not end.
-        If dsFileInfo.dtFileInfo.Select("pathState < 3").Length >= mtnum Then
+        Dim rowsLeft As Integer = dsFileInfo.dtFileInfo.Select("pathState < 3").Length
+        If rowsLeft >= mtnum Then
             roopMax = mtnum
         Else
-            roopMax = dsFileInfo.dtFileInfo.Select("pathState < 3").Length
+            roopMax = rowsLeft
         End If
         ' Every job started increments appcnt, which is what ends this loop.
         Do While appcnt < roopMax
