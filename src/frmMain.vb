@@ -315,6 +315,7 @@ MessageBoxIcon.Warning)
         Dim dlg As New frmSetting
         dlg.Owner = Me
         dlg.ShowDialog()
+        dlg.Dispose()
     End Sub
 
     Private Sub itmStopEncode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itmStopEncode.Click
