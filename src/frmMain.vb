@@ -201,10 +201,16 @@ MessageBoxIcon.Warning)
                     System.Text.RegularExpressions.RegexOptions.Singleline)
                 Dim match As System.Text.RegularExpressions.Match = regex.Match(e.Data)
 
-                currentTime = CType(match.Groups(0).Value.Replace("time=", ""), Double)
+                ' A time in hours:minutes:seconds form is counted in seconds as well.
+                currentTime = 0
+                For Each part As String In match.Groups(0).Value.Replace("time=", "").Split(":"c)
+                    currentTime = currentTime * 60 + CType(part, Double)
+                Next
                 totalTime = DirectCast(dsFileInfo.dtFileInfo.Select("pid = " & pid.ToString())(0).Item("totalTime"), Double)
                 Dim currentRow As fileInfo.dtFileInfoRow = CType(dsFileInfo.dtFileInfo.Select("pid = " & pid.ToString())(0), fileInfo.dtFileInfoRow)
                 Dim totTime As Double = currentRow.endTime - currentRow.startTime
+                ' An end of 0 means the end of the file.
+                If currentRow.endTime = 0 Then totTime = totalTime - currentRow.startTime
                 ' Progress is a percentage of the range length. For example, time=30.0 with a
                 ' range from 0 to 120 gives 25.
                 currentRow.progress = CType(currentTime / totTime * 100, Integer)
@@ -371,10 +377,11 @@ MessageBoxIcon.Warning)
         Try
             ' Opening the file with DirectX works as a validity check; any file it cannot open is
             ' skipped silently. A start and end of 0 mean the whole file, so no -ss or -t is
-            ' added.
+            ' added, and progress is counted against the file's length.
             Dim videom As New Microsoft.DirectX.AudioVideoPlayback.Video(ds.filePath, False)
             ds.startTime = 0
             ds.endTime = 0
+            ds.totalTime = videom.Duration
             videom.Dispose()
         Catch ex As Exception
             'ファイル不正の場合もあるので何もしない

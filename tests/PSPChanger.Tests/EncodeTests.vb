@@ -131,7 +131,7 @@ Public Class EncodeTests
     <Fact>
     Public Sub ProgressFollowsTheEncoderTimeWithinTheRange()
         Using folder As New WorkFolder(), main As New frmMain(), encoder As Process = Process.Start("sleep", "30")
-            Drop(main, folder.MakeVideo("clip.avi", 1))
+            Drop(main, folder.MakeVideo("clip.avi", 4))
             Dim row As fileInfo.dtFileInfoRow = Rows(main)(0)
             row.pid = encoder.Id
             row.startTime = 10
@@ -145,6 +145,13 @@ Public Class EncodeTests
             report("Press [q] to stop, [?] for help")
             report(Nothing)
             Assert.Equal(75, row.progress)
+            report("frame= 3000 fps=0.0 q=28.0 size=    2560kB time=00:01:40.00 bitrate= 209.7kbits/s")
+            Assert.Equal(50, row.progress)
+            ' Without a range, the file's own length counts.
+            row.startTime = 0
+            row.endTime = 0
+            report("frame=   25 fps=0.0 q=28.0 size=      21kB time=1.00 bitrate= 172.0kbits/s")
+            Assert.Equal(25, row.progress)
             encoder.Kill()
         End Using
     End Sub
