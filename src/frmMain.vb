@@ -7,6 +7,8 @@ Public Class frmMain
     Private appcnt As Integer = 0
     Private log As New List(Of Integer)
     Private counter As Integer = 0
+    ' The encoder started last for each row ID, so clear can detach the handlers it was given.
+    Private processes As New Dictionary(Of Integer, System.Diagnostics.Process)
     Friend outputfolder As String = ".\"
     Friend thumb As Boolean = True
     Friend mtnum As Integer = corenum
@@ -179,6 +181,7 @@ Public Class frmMain
             'プロセス起動
             ptpsub.Start()
             RowInfoClear.pid = ptpsub.Id
+            processes(RowInfoClear.ID) = ptpsub
             ' FFmpeg writes its progress lines to standard error, so that is the stream read here.
             ptpsub.BeginErrorReadLine()
 
@@ -227,6 +230,7 @@ MessageBoxIcon.Warning)
 
     Private Sub Ptpsub_Exited(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim rownum As String = CType(sender, System.Diagnostics.Process).StartInfo.EnvironmentVariables.Item("rownum")
+        CType(sender, System.Diagnostics.Process).Dispose()
         ' Rows removed by clear are ignored here, and appcnt is not touched for them.
         If dsFileInfo.dtFileInfo.Select("ID = " & rownum).Length = 0 Then
             Exit Sub
@@ -286,6 +290,8 @@ MessageBoxIcon.Warning)
             ptjpg.StartInfo.UseShellExecute = False
             'プロセス起動
             ptjpg.Start()
+            ' Nothing waits for the thumbnail, so the process object is released at once.
+            ptjpg.Dispose()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, _
@@ -406,12 +412,14 @@ MessageBoxIcon.Warning)
     Private Function clearAllProcesses() As Integer
         Dim drr() As Object = dsFileInfo.dtFileInfo.Select("rowLock = True")
         For Each ds As fileInfo.dtFileInfoRow In drr
-            Dim ptps As System.Diagnostics.Process = System.Diagnostics.Process.GetProcessById(ds.pid)
+            Dim ptps As System.Diagnostics.Process = processes(ds.ID)
             ptps.EnableRaisingEvents = False
-            ' The handler is detached before the kill, so killed jobs do not start new ones while
-            ' everything is being cleared.
+            ' The handlers are detached before the kill, so killed jobs do not start new ones while
+            ' everything is being cleared, and their last lines reach no closed window.
             RemoveHandler ptps.Exited, AddressOf Ptpsub_Exited
+            RemoveHandler ptps.ErrorDataReceived, AddressOf printStdout
             ptps.Kill()
+            ptps.Dispose()
             ds.rowLock = False
         Next
         counter = 0
