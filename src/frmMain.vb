@@ -110,7 +110,6 @@ Public Class frmMain
         Try
             Dim ptpsub As System.Diagnostics.Process
             Dim sParam As String = String.Empty
-            Dim sParam1 As String = String.Empty
             Dim cnt As Integer = 0
             Dim RowInfoClear As fileInfo.dtFileInfoRow
             Dim drr As DataRow()
@@ -195,7 +194,6 @@ MessageBoxIcon.Warning)
     Private Sub printStdout(ByVal sender As Object, ByVal e As System.Diagnostics.DataReceivedEventArgs)
         Try
             Dim pid As Integer = CType(sender, System.Diagnostics.Process).Id
-            Dim totalTime As Double
             Dim currentTime As Double
             If e.Data.Contains("time=") = True Then
                 Dim regex As New System.Text.RegularExpressions.Regex( _
@@ -209,11 +207,10 @@ MessageBoxIcon.Warning)
                 For Each part As String In match.Groups(0).Value.Replace("time=", "").Split(":"c)
                     currentTime = currentTime * 60 + CType(part, Double)
                 Next
-                totalTime = DirectCast(dsFileInfo.dtFileInfo.Select("pid = " & pid.ToString())(0).Item("totalTime"), Double)
                 Dim currentRow As fileInfo.dtFileInfoRow = CType(dsFileInfo.dtFileInfo.Select("pid = " & pid.ToString())(0), fileInfo.dtFileInfoRow)
                 Dim totTime As Double = currentRow.endTime - currentRow.startTime
                 ' An end of 0 means the end of the file.
-                If currentRow.endTime = 0 Then totTime = totalTime - currentRow.startTime
+                If currentRow.endTime = 0 Then totTime = currentRow.totalTime - currentRow.startTime
                 ' Progress is a percentage of the range length. For example, time=30.0 with a
                 ' range from 0 to 120 gives 25.
                 currentRow.progress = CType(currentTime / totTime * 100, Integer)
@@ -335,12 +332,11 @@ MessageBoxIcon.Warning)
         Dim currentRow As DataGridViewRow = grdFileList.CurrentRow
         Dim currentDataRow As fileInfo.dtFileInfoRow = CType(CType(currentRow.DataBoundItem, System.Data.DataRowView).Row, fileInfo.dtFileInfoRow)
         If currentDataRow.rowLock = True Then
-            Dim currentRowData As fileInfo.dtFileInfoRow = CType(dsFileInfo.dtFileInfo.Select("ID = " & currentDataRow.ID.ToString())(0), fileInfo.dtFileInfoRow)
             Dim ptps As System.Diagnostics.Process = System.Diagnostics.Process.GetProcessById(currentDataRow.pid)
-            currentRowData.rowLock = False
+            currentDataRow.rowLock = False
             ' Setting 99 keeps the stopped row out of the "pathState < 3" queue. The Kill still
             ' raises Exited, which frees the slot and starts the next row.
-            currentRowData.pathState = 99
+            currentDataRow.pathState = 99
             ptps.Kill()
         End If
 
@@ -438,8 +434,7 @@ MessageBoxIcon.Warning)
         Dim currentDataRow As fileInfo.dtFileInfoRow = CType(CType(currentRow.DataBoundItem, System.Data.DataRowView).Row, fileInfo.dtFileInfoRow)
         ' The range can only be edited on a row that is not currently being encoded.
         If currentDataRow.rowLock = False Then
-            Dim currentRowData As fileInfo.dtFileInfoRow = CType(dsFileInfo.dtFileInfo.Select("ID = " & currentDataRow.ID.ToString())(0), fileInfo.dtFileInfoRow)
-            Dim dlg As New frmVSetting(currentRowData.filePath, currentRowData)
+            Dim dlg As New frmVSetting(currentDataRow.filePath, currentDataRow)
             dlg.ShowDialog()
         End If
     End Sub

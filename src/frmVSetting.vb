@@ -19,12 +19,11 @@ Public Class frmVSetting
         vdoStart.Size = picSize
         vdoEnd.Size = picSize
 
-        Dim fileName As String = filePath
         row = rw
 
         ' Two players on the same file let the start and end previews seek independently.
-        vdo1 = Video.FromFile(fileName)
-        vdo2 = Video.FromFile(fileName)
+        vdo1 = Video.FromFile(filePath)
+        vdo2 = Video.FromFile(filePath)
 
         '初期表示時に行を表示させないようにする設定
         vdo1.CurrentPosition = 0
