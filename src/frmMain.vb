@@ -111,7 +111,7 @@ Public Class frmMain
             Dim ptpsub As System.Diagnostics.Process
             Dim sParam As String = String.Empty
             Dim cnt As Integer = 0
-            Dim RowInfoClear As fileInfo.dtFileInfoRow
+            Dim rowInfo As fileInfo.dtFileInfoRow
             Dim drr As DataRow()
             Do While True
                 SyncLock dsFileInfo.dtFileInfo.Rows.SyncRoot
@@ -125,10 +125,10 @@ Public Class frmMain
                         appcnt -= 1
                         Return 0
                     End If
-                    RowInfoClear = CType(drr(0), fileInfo.dtFileInfoRow)
+                    rowInfo = CType(drr(0), fileInfo.dtFileInfoRow)
                     ' The claim is made inside the lock, so two calls cannot take the same row.
-                    If RowInfoClear.rowLock = False Then
-                        RowInfoClear.rowLock = True
+                    If rowInfo.rowLock = False Then
+                        rowInfo.rowLock = True
                         Exit Do
                     End If
                 End SyncLock
@@ -139,22 +139,22 @@ Public Class frmMain
             Loop
 
 
-            sParam = "-y -i """ & RowInfoClear.filePath & """" & _
-                " -title """ & RowInfoClear.fileName & """"
+            sParam = "-y -i """ & rowInfo.filePath & """" & _
+                " -title """ & rowInfo.fileName & """"
             sParam += " -bitexact" & _
                 " -vcodec h264 -coder 1 -vlevel 13 -bufsize 128 -g 250" & _
                 " -s 480x272 -r 29.97 -b " & numVideo.Value.ToString() & _
-                " -passlogfile """ & RowInfoClear.ID.ToString() & """ -pass " & RowInfoClear.pathState.ToString() & " -acodec aac "
+                " -passlogfile """ & rowInfo.ID.ToString() & """ -pass " & rowInfo.pathState.ToString() & " -acodec aac "
             sParam += "-ac 2 -ar 48000" & _
                 " -ab " & numAudio.Value.ToString() & _
-                " -f psp """ & outputfolder & "\" & RowInfoClear.fileName & ".mp4"""
-            If RowInfoClear.startTime <> 0 Then
+                " -f psp """ & outputfolder & "\" & rowInfo.fileName & ".mp4"""
+            If rowInfo.startTime <> 0 Then
                 ' Times are rounded to tenths of a second. For example, a start of 12.34 gives
                 ' "-ss 12.3", and an end of 40 with that start gives "-t 27.7".
-                sParam += " -ss " & (System.Math.Round(RowInfoClear.startTime * 10) / 10).ToString()
+                sParam += " -ss " & (System.Math.Round(rowInfo.startTime * 10) / 10).ToString()
             End If
-            If RowInfoClear.endTime <> 0 Then
-                sParam = sParam & " -t " & (System.Math.Round((RowInfoClear.endTime - RowInfoClear.startTime) * 10) / 10).ToString()
+            If rowInfo.endTime <> 0 Then
+                sParam = sParam & " -t " & (System.Math.Round((rowInfo.endTime - rowInfo.startTime) * 10) / 10).ToString()
             End If
 
             ptpsub = New System.Diagnostics.Process()
@@ -168,8 +168,8 @@ Public Class frmMain
             ptpsub.StartInfo.RedirectStandardInput = True
             ' The row ID travels with the process so the exit handler can find its row again; a
             ' pid only identifies a running process.
-            ptpsub.StartInfo.EnvironmentVariables.Add("rownum", RowInfoClear.ID.ToString())
-            RowInfoClear.pathStateText = "Pass-" & RowInfoClear.pathState.ToString() & " 処理中"
+            ptpsub.StartInfo.EnvironmentVariables.Add("rownum", rowInfo.ID.ToString())
+            rowInfo.pathStateText = "Pass-" & rowInfo.pathState.ToString() & " 処理中"
             ptpsub.EnableRaisingEvents = True
             ' Exited is raised on the form's thread, so the handler can touch the grid, the table
             ' and appcnt without locking.
@@ -179,8 +179,8 @@ Public Class frmMain
 
             'プロセス起動
             ptpsub.Start()
-            RowInfoClear.pid = ptpsub.Id
-            processes(RowInfoClear.ID) = ptpsub
+            rowInfo.pid = ptpsub.Id
+            processes(rowInfo.ID) = ptpsub
             ' FFmpeg writes its progress lines to standard error, so that is the stream read here.
             ptpsub.BeginErrorReadLine()
 
@@ -233,18 +233,18 @@ MessageBoxIcon.Warning)
             Exit Sub
         End If
         appcnt -= 1
-        Dim RowInfoClear As fileInfo.dtFileInfoRow = CType(dsFileInfo.dtFileInfo.Select("ID = " & rownum)(0), fileInfo.dtFileInfoRow)
+        Dim rowInfo As fileInfo.dtFileInfoRow = CType(dsFileInfo.dtFileInfo.Select("ID = " & rownum)(0), fileInfo.dtFileInfoRow)
         ' Read the state before it is raised. A row that exits pass 1 becomes 2 and is picked up
         ' again for pass 2; one that exits pass 2 becomes 3 and drops out of every "pathState < 3"
         ' query.
-        Dim exitedPathState As Integer = RowInfoClear.pathState
-        RowInfoClear.pathStateText = "待機中"
+        Dim exitedPathState As Integer = rowInfo.pathState
+        rowInfo.pathStateText = "待機中"
         If exitedPathState = 2 Then
-            RowInfoClear.pathStateText = "完了"
+            rowInfo.pathStateText = "完了"
         End If
-        RowInfoClear.progress = 100
-        RowInfoClear.pathState = RowInfoClear.pathState + 1
-        RowInfoClear.rowLock = False
+        rowInfo.progress = 100
+        rowInfo.pathState = rowInfo.pathState + 1
+        rowInfo.rowLock = False
         counter += 1
         prgCompress.Value = CType(counter / dsFileInfo.dtFileInfo.Rows.Count * 50, Integer)
 
@@ -273,9 +273,9 @@ MessageBoxIcon.Warning)
         Try
             Dim param As String = String.Empty
             Dim drr() As DataRow = dsFileInfo.dtFileInfo.Select("ID=" & id.ToString())
-            Dim RowInfoClear As fileInfo.dtFileInfoRow = CType(drr(0), fileInfo.dtFileInfoRow)
-            Dim fileName = RowInfoClear.fileName
-            param = "-y -i """ & RowInfoClear.filePath & """ " & _
+            Dim rowInfo As fileInfo.dtFileInfoRow = CType(drr(0), fileInfo.dtFileInfoRow)
+            Dim fileName = rowInfo.fileName
+            param = "-y -i """ & rowInfo.filePath & """ " & _
                 "-f image2 -ss 5 -vframes 1 -s 160x120 -an "
             param = param & """" & outputfolder & "\" & fileName & ".jpg"""
 
