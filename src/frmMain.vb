@@ -175,7 +175,7 @@ Public Class frmMain
             ' and appcnt without locking.
             ptpsub.SynchronizingObject = Me
             AddHandler ptpsub.Exited, AddressOf Ptpsub_Exited
-            AddHandler ptpsub.ErrorDataReceived, AddressOf printStdout
+            AddHandler ptpsub.ErrorDataReceived, AddressOf updateProgress
 
             'プロセス起動
             ptpsub.Start()
@@ -191,7 +191,7 @@ MessageBoxIcon.Warning)
         End Try
     End Function
 
-    Private Sub printStdout(ByVal sender As Object, ByVal e As System.Diagnostics.DataReceivedEventArgs)
+    Private Sub updateProgress(ByVal sender As Object, ByVal e As System.Diagnostics.DataReceivedEventArgs)
         Try
             Dim pid As Integer = CType(sender, System.Diagnostics.Process).Id
             Dim currentTime As Double
@@ -413,7 +413,7 @@ MessageBoxIcon.Warning)
             ' The handlers are detached before the kill, so killed jobs do not start new ones while
             ' everything is being cleared, and their last lines reach no closed window.
             RemoveHandler ptps.Exited, AddressOf Ptpsub_Exited
-            RemoveHandler ptps.ErrorDataReceived, AddressOf printStdout
+            RemoveHandler ptps.ErrorDataReceived, AddressOf updateProgress
             ptps.Kill()
             ptps.Dispose()
             ds.rowLock = False

@@ -136,7 +136,7 @@ Public Class EncodeTests
             row.pid = encoder.Id
             row.startTime = 10
             row.endTime = 210
-            Dim report = Sub(line As String) CallHandler(main, "printStdout", encoder,
+            Dim report = Sub(line As String) CallHandler(main, "updateProgress", encoder,
                 Activator.CreateInstance(GetType(DataReceivedEventArgs), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {line}, Nothing))
 
             report("frame= 4500 fps=0.0 q=28.0 size=    3840kB time=150.00 bitrate= 209.7kbits/s")
