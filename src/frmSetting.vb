@@ -46,32 +46,32 @@ Public Class frmSetting
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        Dim play As frmMain
+        Dim mainForm As frmMain
 
         'mainのオブジェクト作成
-        play = Me.Owner
+        mainForm = Me.Owner
 
         FileOpen(1, "setting.ini", OpenMode.Output)
         PrintLine(1, numVideo.Value.ToString)
-        play.numVideo.Value = numVideo.Value
+        mainForm.numVideo.Value = numVideo.Value
         PrintLine(1, numAudio.Value.ToString)
-        play.numAudio.Value = numAudio.Value
+        mainForm.numAudio.Value = numAudio.Value
         PrintLine(1, txtSavePass.Text)
-        play.outputfolder = txtSavePass.Text
+        mainForm.outputfolder = txtSavePass.Text
         PrintLine(1, cmbMtMode.SelectedItem)
         ' "Max" takes the main window's core count. Every other item is a digit string.
         If cmbMtMode.SelectedItem.ToString = "Max" Then
             'コア数を代入
-            play.mtnum = play.corenum
+            mainForm.mtnum = mainForm.corenum
         Else
-            play.mtnum = CInt(cmbMtMode.SelectedItem)
+            mainForm.mtnum = CInt(cmbMtMode.SelectedItem)
         End If
 
         PrintLine(1, cmbThumbs.SelectedItem)
         If cmbThumbs.SelectedItem.ToString = "有" Then
-            play.thumb = True
+            mainForm.thumb = True
         Else
-            play.thumb = False
+            mainForm.thumb = False
         End If
 
         FileClose(1)
